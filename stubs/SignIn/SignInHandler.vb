@@ -1,6 +1,6 @@
 ' Stand-in for the application's sign-in page and passwords list, which are not part of this
 ' project: it fills the session as they do, each key from the query string, then returns the
-' browser to ReturnUrl. It checks no credentials.
+' browser to ReturnUrl. It checks no credentials; with no UserID given it shows a form for the keys.
 Public Class SignInHandler
     Implements IHttpHandler, IRequiresSessionState
 
@@ -17,6 +17,13 @@ Public Class SignInHandler
 
     Public Sub ProcessRequest(context As HttpContext) Implements IHttpHandler.ProcessRequest
         Dim query = context.Request.QueryString
+        If String.IsNullOrEmpty(query("UserID")) Then
+            context.Response.Write("<!DOCTYPE html><html><head><title>Sign in</title></head><body><form method=""get"" action=""" & context.Request.Path & """>" &
+                "<input type=""hidden"" name=""ReturnUrl"" value=""" & HttpUtility.HtmlAttributeEncode(query("ReturnUrl")) & """ />" &
+                String.Concat(Keys.Select(Function(key) "<label>" & key & " <input name=""" & key & """ /></label><br />")) &
+                "<input type=""submit"" value=""Sign in"" /></form></body></html>")
+            Return
+        End If
         For Each key In Keys
             context.Session(key) = query(key)
         Next
