@@ -172,8 +172,15 @@ Namespace Telerik.Web.UI
             If AutoPostBack Then writer.AddAttribute(HtmlTextWriterAttribute.Onchange, PostBackScript())
         End Sub
 
+        ' Check boxes drop down from a summary of the checked items, and post back when they close.
         Protected Overrides Sub RenderContents(writer As HtmlTextWriter)
-            If CheckBoxes AndAlso CheckedItems.Count = 0 Then writer.Write("<span>" & HttpUtility.HtmlEncode(EmptyMessage) & "</span>")
+            If CheckBoxes Then
+                If AutoPostBack Then writer.AddAttribute("ontoggle", "if (!this.open) " & PostBackScript())
+                writer.RenderBeginTag("details")
+                writer.RenderBeginTag("summary")
+                writer.WriteEncodedText(If(CheckedItems.Count = 0, EmptyMessage, String.Join(", ", CheckedItems.Select(Function(item) item.Text))))
+                writer.RenderEndTag()
+            End If
             For i = 0 To Items.Count - 1
                 Dim item = Items(i)
                 If CheckBoxes Then
@@ -183,11 +190,11 @@ Namespace Telerik.Web.UI
                     writer.AddAttribute(HtmlTextWriterAttribute.Value, i.ToString())
                     If item.Checked Then writer.AddAttribute(HtmlTextWriterAttribute.Checked, "checked")
                     If Not IsEnabled Then writer.AddAttribute(HtmlTextWriterAttribute.Disabled, "disabled")
-                    If AutoPostBack Then writer.AddAttribute(HtmlTextWriterAttribute.Onclick, PostBackScript())
                     writer.RenderBeginTag(HtmlTextWriterTag.Input)
                     writer.RenderEndTag()
                     writer.WriteEncodedText(item.Text)
                     writer.RenderEndTag()
+                    writer.WriteBreak()
                 Else
                     writer.AddAttribute(HtmlTextWriterAttribute.Value, i.ToString())
                     If item Is SelectedItem Then writer.AddAttribute(HtmlTextWriterAttribute.Selected, "selected")
@@ -196,6 +203,7 @@ Namespace Telerik.Web.UI
                     writer.RenderEndTag()
                 End If
             Next
+            If CheckBoxes Then writer.RenderEndTag()
         End Sub
     End Class
 
