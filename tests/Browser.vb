@@ -1,5 +1,3 @@
-Imports System.Web
-
 ''' <summary>
 ''' A browser against the started site (APP_URL): signs in through the stand-in, reads the page's
 ''' HTML and posts back its form as a browser does.

@@ -1,5 +1,3 @@
-Imports System.Web
-
 Namespace Passwordstate
 
     Public Class Audit

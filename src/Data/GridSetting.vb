@@ -1,4 +1,3 @@
-Imports System.Web
 Imports Telerik.Web.UI
 
 Namespace Passwordstate

@@ -1,5 +1,3 @@
-Imports System.Web
-
 Namespace Passwordstate
 
     ''' <summary>The password reset tasks (dependencies) linked to a password.</summary>
