@@ -181,6 +181,7 @@ Namespace Telerik.Web.UI
                 writer.WriteEncodedText(If(CheckedItems.Count = 0, EmptyMessage, String.Join(", ", CheckedItems.Select(Function(item) item.Text))))
                 writer.RenderEndTag()
             End If
+            Dim selected = SelectedItem
             For i = 0 To Items.Count - 1
                 Dim item = Items(i)
                 If CheckBoxes Then
@@ -197,7 +198,7 @@ Namespace Telerik.Web.UI
                     writer.WriteBreak()
                 Else
                     writer.AddAttribute(HtmlTextWriterAttribute.Value, i.ToString())
-                    If item Is SelectedItem Then writer.AddAttribute(HtmlTextWriterAttribute.Selected, "selected")
+                    If item Is selected Then writer.AddAttribute(HtmlTextWriterAttribute.Selected, "selected")
                     writer.RenderBeginTag(HtmlTextWriterTag.Option)
                     writer.WriteEncodedText(item.Text)
                     writer.RenderEndTag()
