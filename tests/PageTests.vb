@@ -21,6 +21,7 @@ Public Class PageTests
     Public Sub OpeningThePageShowsThePasswordItsTasksInOrderAndItsActivity()
         AddPassword(1001)
         AddHost(10011, "web-1001", 1, "Windows Server 2019", Nothing)
+        Sql("UPDATE Hosts SET HeartbeatMessage = '<b>up</b>' WHERE HostID = 10011")
         AddTask(1001, "b", 10011, 1)
         AddTask(1001, "a", Nothing, 0)
         AddTask(1001, "c", Nothing, 2)
@@ -39,6 +40,7 @@ Public Class PageTests
         For Each shown In {"web-1001", "account1001", "Script 1001", "Windows Service", ">Delete<", ">Send Heartbeat Request for Host<"}
             Assert.Contains(shown, row)
         Next
+        Assert.Contains("&lt;b&gt;up&lt;/b&gt;", row)
         Assert.Contains("<td>3/4/2026 5:06:07 AM</td>", page.Grid("RadGrid2"))
         Assert.Contains("added-1001", page.Grid("RadGrid2"))
     End Sub

@@ -883,7 +883,7 @@ Partial Public Class passwords_shared_viewdependencies_aspx
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
         Dim Container As GridItem = CType(target.BindingContainer, GridItem)
         ' The tooltip body is the row's heartbeat message.
-        target.SetDataBoundString(0, Convert.ToString(Me.Eval("HostHeartbeatMessage").ToString(), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("HostHeartbeatMessage").ToString()), CultureInfo.CurrentCulture))
     End Sub
 
     ''' <summary>
