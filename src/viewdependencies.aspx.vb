@@ -376,18 +376,6 @@ Public Class passwords_shared_viewdependencies
         Dim dataItem As GridDataItem
         Dim TaskID As String
 
-        ' Each row's current position is compared with its stored OrderIndex as strings, and any
-        ' difference is saved. This runs for every drop, before the checks below.
-        For Each dataItem In RadGrid1.Items
-            index = dataItem.ItemIndex.ToString()
-            itemOrderBefore = CType(dataItem.GetDataKeyValue("OrderIndex"), String)
-            TaskID = CType(dataItem.GetDataKeyValue("TaskID"), String)
-
-            If index <> itemOrderBefore Then ' was moved.
-                ResetTask.UpdateOrderIndexForDependency(TaskID, index)
-            End If
-        Next
-
         ' An empty HtmlElement means the row was dropped on a grid item rather than on a page
         ' element. Only a drop onto another row of RadGrid1 is reordered, and never on a passive
         ' node.
@@ -396,11 +384,23 @@ Public Class passwords_shared_viewdependencies
                 If Not e.DestDataItem Is Nothing Then
                     If e.DestDataItem.OwnerGridID = RadGrid1.ClientID Then
                         If Session("PassiveNode") = False Then
+                            ' Each row's position in the whole grid is compared with its stored
+                            ' OrderIndex as strings, and any difference is saved.
+                            For Each dataItem In RadGrid1.Items
+                                index = dataItem.DataSetIndex.ToString()
+                                itemOrderBefore = CType(dataItem.GetDataKeyValue("OrderIndex"), String)
+                                TaskID = CType(dataItem.GetDataKeyValue("TaskID"), String)
+
+                                If index <> itemOrderBefore Then ' was moved.
+                                    ResetTask.UpdateOrderIndexForDependency(TaskID, index)
+                                End If
+                            Next
+
                             ' The string variable index is reused here to hold the dragged row's
                             ' position.
-                            index = e.DraggedItems(0).ItemIndex
+                            index = e.DraggedItems(0).DataSetIndex
 
-                            ResetTask.ReorderResetTasks(index.ToString, e.DestDataItem.ItemIndex.ToString(), Session("PasswordID"))
+                            ResetTask.ReorderResetTasks(index.ToString, e.DestDataItem.DataSetIndex.ToString(), Session("PasswordID"))
                             RadGrid1.Rebind()
 
                             Dim Script As String = "displayPopupMessage('Password Reset Dependency Successfully Reordered.');"

@@ -106,8 +106,8 @@ Public Class PageTests
     <Fact>
     Public Sub APassiveNodeCannotAddChangeLayoutsDeleteOrReorder()
         AddPassword(1004)
-        AddTask(1004, "a", Nothing, 0)
-        AddTask(1004, "b", Nothing, 1)
+        AddTask(1004, "a", Nothing, 5)
+        AddTask(1004, "b", Nothing, 7)
 
         Dim page = Browser.SignIn(1004, "&PassiveNode=True")
 
@@ -118,6 +118,7 @@ Public Class PageTests
         Assert.Equal(2, TaskCount(1004))
         page.Post("RadGrid1", "RowDrop$1$0")
         Assert.Equal({"dep-a", "dep-b"}, page.DependencyNames())
+        Assert.Equal("5,7", Sql("SELECT group_concat(OrderIndex) FROM (SELECT OrderIndex FROM ResetTasks WHERE PasswordID = 1004 ORDER BY OrderIndex)"))
         Assert.DoesNotContain("Successfully Reordered", page.Html)
     End Sub
 
@@ -250,6 +251,21 @@ Public Class PageTests
         Assert.Equal({"dep-c", "dep-a", "dep-b"}, page.DependencyNames())
         Assert.Equal("c,a,b", Sql("SELECT group_concat(substr(DependencyName, 5)) FROM (SELECT DependencyName FROM ResetTasks WHERE PasswordID = 1008 ORDER BY OrderIndex)"))
         Assert.Contains("displayPopupMessage('Password Reset Dependency Successfully Reordered.');", page.Html)
+    End Sub
+
+    <Fact>
+    Public Sub DroppingARowOnALaterPageReordersTheTasksOfThatPage()
+        AddPassword(1019)
+        For i = 0 To 11
+            AddTask(1019, "t" & i.ToString("00"), Nothing, i)
+        Next
+        Dim page = Browser.SignIn(1019)
+        page.Post("RadGrid1", "Page$1")
+
+        page.Post("RadGrid1", "RowDrop$1$0")
+
+        Assert.Equal({"dep-t11", "dep-t10"}, page.DependencyNames())
+        Assert.Equal("t00,t01,t02,t03,t04,t05,t06,t07,t08,t09,t11,t10", Sql("SELECT group_concat(substr(DependencyName, 5)) FROM (SELECT DependencyName FROM ResetTasks WHERE PasswordID = 1019 ORDER BY OrderIndex)"))
     End Sub
 
     Private Shared Function SavedPageSize(user As String, grid As String) As Object

@@ -145,6 +145,14 @@ Namespace Telerik.Web.UI
         Public ReadOnly Property ItemIndex As Integer
         Public ReadOnly Property DataItem As Object Implements IDataItemContainer.DataItem
 
+        ''' <summary>The row's position in the grid's whole data, across pages.</summary>
+        Public ReadOnly Property DataSetIndex As Integer
+            Get
+                Dim grid = OwnerTableView.OwnerGrid
+                Return If(grid.AllowPaging, grid.CurrentPageIndex * grid.PageSize, 0) + ItemIndex
+            End Get
+        End Property
+
         Public ReadOnly Property OwnerGridID As String
             Get
                 Return OwnerTableView.OwnerGrid.ClientID
