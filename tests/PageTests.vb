@@ -292,6 +292,8 @@ Public Class PageTests
         Assert.Equal("0", SavedPageSize("u1009", "SyncTasks2"))
         page = Browser.SignIn(1009)
         Assert.Equal(25, page.DependencyNames().Length)
+        choose("Save Grid Layout")
+        Assert.Equal("0", SavedPageSize("u1009", "SyncTasks2"))
         choose("Reset to 30 Records")
         Sql("DELETE FROM GridSettings WHERE UserID = 'u1009'")
         choose("Save Grid Layout")

@@ -8,9 +8,10 @@ Namespace Passwordstate
     ''' </summary>
     Public Class GridSetting
 
+        ''' <summary>Stores PageSizeValue, or "0" while the grid shows all records on one page.</summary>
         Public Shared Sub SaveGridSettings(ByVal GridName As String, ByVal ScreenResolution As String, ByVal Grid As RadGrid, ByVal PageSizeValue As String)
             Database.Execute("INSERT OR REPLACE INTO GridSettings (UserID, GridName, ScreenResolution, PageSize) VALUES (@p0, @p1, @p2, @p3)",
-                             HttpContext.Current.Session("UserID"), GridName, ScreenResolution, PageSizeValue)
+                             HttpContext.Current.Session("UserID"), GridName, ScreenResolution, If(Grid.AllowPaging, PageSizeValue, "0"))
         End Sub
 
         ''' <summary>Applies the stored page size to the grid; with none stored the grid stays as built.</summary>
