@@ -148,8 +148,7 @@ Namespace Telerik.Web.UI
         ''' <summary>The row's position in the grid's whole data, across pages.</summary>
         Public ReadOnly Property DataSetIndex As Integer
             Get
-                Dim grid = OwnerTableView.OwnerGrid
-                Return If(grid.AllowPaging, grid.CurrentPageIndex * grid.PageSize, 0) + ItemIndex
+                Return OwnerTableView.OwnerGrid.FirstItemIndex + ItemIndex
             End Get
         End Property
 
@@ -290,6 +289,13 @@ Namespace Telerik.Web.UI
             End Set
         End Property
 
+        ''' <summary>The position in the whole data of the current page's first row.</summary>
+        Friend ReadOnly Property FirstItemIndex As Integer
+            Get
+                Return If(AllowPaging, CurrentPageIndex * PageSize, 0)
+            End Get
+        End Property
+
         Private ReadOnly Property PageCount As Integer
             Get
                 Return If(AllowPaging AndAlso PageSize > 0, Math.Max(1, CInt(Math.Ceiling(RowCount / PageSize))), 1)
@@ -318,7 +324,7 @@ Namespace Telerik.Web.UI
             DataSource = Nothing
             RowCount = view.Count
             CurrentPageIndex = Math.Min(CurrentPageIndex, PageCount - 1)
-            Dim first = If(AllowPaging, CurrentPageIndex * PageSize, 0)
+            Dim first = FirstItemIndex
             Dim count = If(AllowPaging, Math.Min(PageSize, RowCount - first), RowCount)
             Controls.Clear()
             MasterTableView.DataKeyValues.Clear()
