@@ -116,7 +116,7 @@ Public Class passwords_shared_viewdependencies
         Dim Counter As Integer = 0
         Dim result As New DataTable
         Dim ErrorMessage As String = ""
-        Dim PrevMemberOf As String = ""
+        Dim PrevOperatingSystem As String = ""
 
         ' The list is cleared first because this runs again each time the host type changes.
         OperatingSystems.Items.Clear()
@@ -130,7 +130,7 @@ Public Class passwords_shared_viewdependencies
                 ' Only adjacent rows with the same OperatingSystem are merged. For example, A, A,
                 ' B gives A, B, but A, B, A gives all three. This relies on the query returning
                 ' rows grouped by name.
-                If PrevMemberOf <> dr("OperatingSystem").ToString() Then
+                If PrevOperatingSystem <> dr("OperatingSystem").ToString() Then
                     Dim rcbItem As New RadComboBoxItem()
                     rcbItem.Text = dr("OperatingSystem").ToString
                     rcbItem.Value = dr("OperatingSystem").ToString
@@ -139,9 +139,9 @@ Public Class passwords_shared_viewdependencies
                         Counter = Counter + 1
                     End If
                 End If
-                ' PrevMemberOf is updated even for excluded names, so their repeats are skipped as
-                ' well.
-                PrevMemberOf = dr("OperatingSystem").ToString()
+                ' PrevOperatingSystem is updated even for excluded names, so their repeats are
+                ' skipped as well.
+                PrevOperatingSystem = dr("OperatingSystem").ToString()
             Next
         End If
 
@@ -312,32 +312,32 @@ Public Class passwords_shared_viewdependencies
 
         ' Checked operating systems are joined with commas and no trailing comma. For example,
         ' "Windows" and "Linux" become "Windows,Linux", and nothing checked gives "".
-        Dim MemberOf As New StringBuilder
+        Dim OperatingSystemNames As New StringBuilder
         Dim i As Integer = 1
         Dim Coll As IList(Of RadComboBoxItem) = OperatingSystems.CheckedItems
 
         If Coll.Count <> 0 Then
             For Each item As RadComboBoxItem In Coll
                 If i <> Coll.Count Then
-                    MemberOf.Append(item.Text & ",")
+                    OperatingSystemNames.Append(item.Text & ",")
                 Else
-                    MemberOf.Append(item.Text)
+                    OperatingSystemNames.Append(item.Text)
                 End If
                 i = i + 1
             Next
         End If
 
-        ' OS holds the checked DatabaseServerType entries, joined the same way.
-        Dim OS As New StringBuilder
+        ' The checked database server types are joined the same way.
+        Dim DatabaseServerTypeNames As New StringBuilder
         Dim ii As Integer = 1
         Dim Coll2 As IList(Of RadComboBoxItem) = DatabaseServerType.CheckedItems
 
         If Coll2.Count <> 0 Then
             For Each item As RadComboBoxItem In Coll2
                 If ii <> Coll2.Count Then
-                    OS.Append(item.Text & ",")
+                    DatabaseServerTypeNames.Append(item.Text & ",")
                 Else
-                    OS.Append(item.Text)
+                    DatabaseServerTypeNames.Append(item.Text)
                 End If
                 ii = ii + 1
             Next
@@ -346,7 +346,7 @@ Public Class passwords_shared_viewdependencies
         ' The host type filter is sent as display text, not ID, so the "All Host Types" entry
         ' reaches the query as that literal text. UpdateGridSearchData builds the same arguments,
         ' so keep the two in step.
-        RadGrid1.DataSource = ResetTask.QueryDependenciesResetTasksWithFilter(Session("PasswordID"), HostName.Text, HostTypes.SelectedItem.Text, MemberOf.ToString(), OS.ToString())
+        RadGrid1.DataSource = ResetTask.QueryDependenciesResetTasksWithFilter(Session("PasswordID"), HostName.Text, HostTypes.SelectedItem.Text, OperatingSystemNames.ToString(), DatabaseServerTypeNames.ToString())
 
     End Sub
 
@@ -418,31 +418,31 @@ Public Class passwords_shared_viewdependencies
     End Sub
 
     Public Sub UpdateGridSearchData()
-        Dim MemberOf As New StringBuilder
+        Dim OperatingSystemNames As New StringBuilder
         Dim i As Integer = 1
         Dim Coll As IList(Of RadComboBoxItem) = OperatingSystems.CheckedItems
 
         If Coll.Count <> 0 Then
             For Each item As RadComboBoxItem In Coll
                 If i <> Coll.Count Then
-                    MemberOf.Append(item.Text & ",")
+                    OperatingSystemNames.Append(item.Text & ",")
                 Else
-                    MemberOf.Append(item.Text)
+                    OperatingSystemNames.Append(item.Text)
                 End If
                 i = i + 1
             Next
         End If
 
-        Dim OS As New StringBuilder
+        Dim DatabaseServerTypeNames As New StringBuilder
         Dim ii As Integer = 1
         Dim Coll2 As IList(Of RadComboBoxItem) = DatabaseServerType.CheckedItems
 
         If Coll2.Count <> 0 Then
             For Each item As RadComboBoxItem In Coll2
                 If ii <> Coll2.Count Then
-                    OS.Append(item.Text & ",")
+                    DatabaseServerTypeNames.Append(item.Text & ",")
                 Else
-                    OS.Append(item.Text)
+                    DatabaseServerTypeNames.Append(item.Text)
                 End If
                 ii = ii + 1
             Next
@@ -450,7 +450,7 @@ Public Class passwords_shared_viewdependencies
 
         ' Same filter as RadGrid1_NeedDataSource. It is assigned here so that a search or delete
         ' rebinds with the current filter values.
-        RadGrid1.DataSource = ResetTask.QueryDependenciesResetTasksWithFilter(Session("PasswordID"), HostName.Text, HostTypes.SelectedItem.Text, MemberOf.ToString(), OS.ToString())
+        RadGrid1.DataSource = ResetTask.QueryDependenciesResetTasksWithFilter(Session("PasswordID"), HostName.Text, HostTypes.SelectedItem.Text, OperatingSystemNames.ToString(), DatabaseServerTypeNames.ToString())
         RadGrid1.Rebind()
     End Sub
 
