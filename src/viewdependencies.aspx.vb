@@ -83,7 +83,7 @@ Public Class passwords_shared_viewdependencies
         result = HostType.QueryHostTypes(New String() {""})
 
         If result.Rows.Count = 0 Then
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name.ToString()
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name
             ' With endResponse False, execution continues after the redirect, so the rest of this
             ' method and Page_Load still run.
             Response.Redirect("/error/recordnotfound.aspx", False)
@@ -123,7 +123,7 @@ Public Class passwords_shared_viewdependencies
 
         result = OperatingSystem.QueryOperatingSystems(HostTypeID, "")
         If result.Rows.Count = 0 Then
-            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name.ToString()
+            System.Web.HttpContext.Current.Session("FunctionCall") = "Page = " & Page.Request.Url.AbsolutePath & ", Method = " & System.Reflection.MethodBase.GetCurrentMethod().Name
             Response.Redirect("/error/recordnotfound.aspx", False)
         Else
             For Each dr As DataRow In result.Rows
@@ -179,7 +179,7 @@ Public Class passwords_shared_viewdependencies
         GridActionsComboBox.SelectedValue = "Grid Layout Actions..."
 
         Dim Script As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script, True)
     End Sub
 
 
@@ -223,7 +223,7 @@ Public Class passwords_shared_viewdependencies
             RadGrid1.Rebind()
 
             Dim Script2 As String = "HeartbeatFinished();"
-            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", Script2.ToString(), True)
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "MyJavaScript", Script2, True)
 
         ElseIf strCommandName = "Delete" Then
             ResetTask.DeleteResetTask(strArguments(0), strArguments(3), strArguments(9), strArguments(10), strArguments(4), strArguments(5), strArguments(1), strArguments(6), strArguments(7), strArguments(8))
@@ -400,11 +400,11 @@ Public Class passwords_shared_viewdependencies
                             ' position.
                             index = e.DraggedItems(0).DataSetIndex
 
-                            ResetTask.ReorderResetTasks(index.ToString, e.DestDataItem.DataSetIndex.ToString(), Session("PasswordID"))
+                            ResetTask.ReorderResetTasks(index, e.DestDataItem.DataSetIndex.ToString(), Session("PasswordID"))
                             RadGrid1.Rebind()
 
                             Dim Script As String = "displayPopupMessage('Password Reset Dependency Successfully Reordered.');"
-                            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script.ToString(), True)
+                            ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script, True)
                         End If
                     End If
                 End If
@@ -511,7 +511,7 @@ Public Class passwords_shared_viewdependencies
         GridActionsComboBox2.SelectedValue = "Grid Layout Actions..."
 
         Dim Script As String = "displayPopupMessage('Grid Settings Successfully Saved.');"
-        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script.ToString(), True)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "runJavaScript", Script, True)
     End Sub
 
 
