@@ -75,10 +75,8 @@ Public Class passwords_shared_viewdependencies
     End Sub
 
     Public Sub QueryHostTypes()
-        Dim FunctionName As String = ""
         Dim Counter As Integer = 0
-        Dim result As New DataTable
-        Dim ErrorMessage As String = ""
+        Dim result As DataTable
 
         result = HostType.QueryHostTypes(New String() {""})
 
@@ -112,10 +110,8 @@ Public Class passwords_shared_viewdependencies
     End Sub
 
     Public Sub QueryOperatingSystems(ByVal HostTypeID As String)
-        Dim FunctionName As String = ""
         Dim Counter As Integer = 0
-        Dim result As New DataTable
-        Dim ErrorMessage As String = ""
+        Dim result As DataTable
         Dim PrevOperatingSystem As String = ""
 
         ' The list is cleared first because this runs again each time the host type changes.
@@ -246,8 +242,6 @@ Public Class passwords_shared_viewdependencies
 
     Protected Sub RadGrid1_ItemDataBound(ByVal sender As Object, ByVal e As GridItemEventArgs) Handles RadGrid1.ItemDataBound
         If TypeOf e.Item Is GridDataItem Then
-            Dim dataItem As GridDataItem = e.Item
-
             Dim menu As RadMenu = CType(e.Item.FindControl("RadMenu1"), RadMenu)
 
             Dim TaskID As String = e.Item.OwnerTableView.DataKeyValues(e.Item.ItemIndex)("TaskID").ToString()
@@ -470,8 +464,6 @@ Public Class passwords_shared_viewdependencies
     End Sub
 
     Protected Sub Get_RadGrid2_Data()
-        Dim Filter As String = ""
-
         RadGrid2.DataSource = Audit.QueryAuditingForDependencies(Session("PasswordID"))
 
         Dim AuditDateColumn As GridBoundColumn = CType(Me.RadGrid2.Columns.FindByUniqueName("AuditDate"), GridBoundColumn)
